@@ -1,0 +1,18 @@
+Imports System.Runtime.InteropServices
+
+Namespace NetFwTypeLib
+
+<ComImport, _
+ Guid("9C4C6277-5027-441E-AFAE-CA1F542DA009"), _
+ InterfaceType(ComInterfaceType.InterfaceIsIDispatch), _
+ TypeLibType(CShort(4096))> _
+Public Interface INetFwRules
+    Inherits IEnumerable
+    ''' <summary>
+    ''' Inheriting IEnumerable lets For Each walk the existing rules through IDispatch.
+    ''' </summary>
+    <DispId(2)>
+    Sub Add(<[In], MarshalAs(UnmanagedType.Interface)> rule As INetFwRule)
+End Interface
+
+End Namespace
