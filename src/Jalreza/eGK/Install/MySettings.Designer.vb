@@ -17,5 +17,23 @@ Namespace Jalreza.eGK.Install
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public ReadOnly Property ServiceUserName() As String
+            Get
+                Return CType(Me("ServiceUserName"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public ReadOnly Property ServicePassword() As String
+            Get
+                Return CType(Me("ServicePassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace

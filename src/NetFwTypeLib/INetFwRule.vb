@@ -1,0 +1,10 @@
+Namespace NetFwTypeLib
+
+<System.Runtime.InteropServices.ComImport, _
+ System.Runtime.InteropServices.Guid("AF230D27-BABA-4E42-ACED-F524F22CFCE2"), _
+ System.Runtime.InteropServices.InterfaceType(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch), _
+ System.Runtime.InteropServices.TypeLibType(CShort(4096))> _
+Public Interface INetFwRule
+End Interface
+
+End Namespace
