@@ -203,6 +203,8 @@ Public Class Summary
 
         Try
             InstallService()
+            Dim countDown As New NeuStartCountDown()
+            countDown.Show()
         Catch ex As Exception
             LabelError.Text &= ex.Message & vbNewLine
             WriteConsole("ERROR")
