@@ -229,13 +229,13 @@ Public Class Summary
 
     Private Sub ButtonStartInstall_Click(sender As Object, e As RoutedEventArgs) Handles ButtonStartInstall.Click
         ' The install is queued on this dispatcher and starts only after this handler returns. The
-        ' button is disabled and navigation happens first; the log still goes to this page
-        ' instance.
+        ' navigation is queued behind it and runs only when the install wrote no error, so a
+        ' failed install stays on this page with its error and log.
         Dispatcher.BeginInvoke(New Action(AddressOf ProcessQueue))
         ButtonStartInstall.IsEnabled = False
         Dim frame = FirstFloor.ModernUI.Windows.Navigation.NavigationHelper.FindFrame(Nothing, Me)
         If frame IsNot Nothing Then
-            frame.Source = New Uri("/Pages/InstallationsBestaetigung.xaml", UriKind.Relative)
+            Dispatcher.BeginInvoke(New Action(Sub() If LabelError.Text = String.Empty Then frame.Source = New Uri("/Pages/InstallationsBestaetigung.xaml", UriKind.Relative)))
         End If
     End Sub
 
