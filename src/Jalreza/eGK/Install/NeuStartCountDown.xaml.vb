@@ -18,6 +18,7 @@ Public Class NeuStartCountDown
                                                                                            ' Starting at 30, the display counts 30 down to 01,
                                                                                            ' and the 31st tick finds zero seconds and restarts.
                                                                                            If _time.Seconds = 0 Then
+                                                                                               _timer.Stop()
                                                                                                Process.Start("shutdown.exe", "-r -t 0")
                                                                                                Exit Sub
                                                                                            End If
