@@ -41,16 +41,18 @@ Public Class Summary
         Dim psi As New ProcessStartInfo()
         psi.CreateNoWindow = True
         psi.FileName = "C:\Services\Jalreza\eGK\id100service\install.bat"
-        Dim proc As Process = Process.Start(psi)
-        proc.WaitForExit()
+        Using proc As Process = Process.Start(psi)
+            proc.WaitForExit()
+        End Using
     End Sub
 
     Private Shared Sub ExecUninstallBatchFile()
         Dim psi As New ProcessStartInfo()
         psi.CreateNoWindow = True
         psi.FileName = "C:\Services\Jalreza\eGK\id100service\uninstall.bat"
-        Dim proc As Process = Process.Start(psi)
-        proc.WaitForExit()
+        Using proc As Process = Process.Start(psi)
+            proc.WaitForExit()
+        End Using
     End Sub
 
     ''' <summary>
