@@ -35,7 +35,8 @@ Public Class Summary
     End Sub
 
     ''' <summary>
-    ''' Blocks the calling thread, which here is the UI thread, until the script exits.
+    ''' Blocks the calling thread, which here is the UI thread, until the script exits. A nonzero
+    ''' exit code throws, so the install stops with an error instead of reporting success.
     ''' </summary>
     Private Shared Sub ExecInstallBatchFile()
         Dim psi As New ProcessStartInfo()
@@ -43,6 +44,7 @@ Public Class Summary
         psi.FileName = "C:\Services\Jalreza\eGK\id100service\install.bat"
         Using proc As Process = Process.Start(psi)
             proc.WaitForExit()
+            If proc.ExitCode <> 0 Then Throw New Exception($"{psi.FileName} endete mit dem Exit-Code {proc.ExitCode}.")
         End Using
     End Sub
 
@@ -52,6 +54,7 @@ Public Class Summary
         psi.FileName = "C:\Services\Jalreza\eGK\id100service\uninstall.bat"
         Using proc As Process = Process.Start(psi)
             proc.WaitForExit()
+            If proc.ExitCode <> 0 Then Throw New Exception($"{psi.FileName} endete mit dem Exit-Code {proc.ExitCode}.")
         End Using
     End Sub
 
