@@ -1,12 +1,11 @@
-Imports System.Runtime.CompilerServices, System.Runtime.InteropServices
+Imports System.Runtime.InteropServices
 
 Namespace NetFwTypeLib
 
 <ComImport, _
  Guid("98325047-C671-4174-8D81-DEFCD3F03186"), _
  InterfaceType(ComInterfaceType.InterfaceIsIDispatch), _
- TypeLibType(CShort(4096)), _
- CompilerGenerated> _
+ TypeLibType(TypeLibTypeFlags.FDispatchable)> _
 Public Interface INetFwPolicy2
     ''' <summary>
     ''' DispIds must match the firewall type library. Calls go through IDispatch by id, not by name.

@@ -5,7 +5,7 @@ Namespace NetFwTypeLib
 <ComImport, _
  Guid("9C27C8DA-189B-4DDE-89F7-8B39A316782C"), _
  InterfaceType(ComInterfaceType.InterfaceIsIDispatch), _
- TypeLibType(CShort(4096))> _
+ TypeLibType(TypeLibTypeFlags.FDispatchable)> _
 Public Interface INetFwRule2
     Inherits INetFwRule
     ''' <summary>

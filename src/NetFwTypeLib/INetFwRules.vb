@@ -5,7 +5,7 @@ Namespace NetFwTypeLib
 <ComImport, _
  Guid("9C4C6277-5027-441E-AFAE-CA1F542DA009"), _
  InterfaceType(ComInterfaceType.InterfaceIsIDispatch), _
- TypeLibType(CShort(4096))> _
+ TypeLibType(TypeLibTypeFlags.FDispatchable)> _
 Public Interface INetFwRules
     Inherits IEnumerable
     ''' <summary>
