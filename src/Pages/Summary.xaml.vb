@@ -16,9 +16,9 @@ Public Class Summary
     ''' </summary>
     Private ReadOnly Property eGKService() As ServiceController
         Get
-            For Each dr In ServiceController.GetServices()
-                If dr.ServiceName.Equals("ID100Service") Then
-                    Return dr
+            For Each service In ServiceController.GetServices()
+                If service.ServiceName.Equals("ID100Service") Then
+                    Return service
                 End If
             Next
             Return Nothing
@@ -66,8 +66,8 @@ Public Class Summary
     Private Sub CreateServiceConfigFile()
         Dim contentWriter As System.IO.StreamWriter
         contentWriter = System.IO.File.CreateText("C:\Services\Jalreza\eGK\id100service\config.txt")
-        contentWriter.WriteLine($"Port={5724}")
-        contentWriter.WriteLine($"CallBrowser={True.ToString()}")
+        contentWriter.WriteLine("Port=5724")
+        contentWriter.WriteLine("CallBrowser=True")
         ' If the selected browser is neither Chrome nor Firefox, no BrowserCommand line is
         ' written.
         If SelectedBrowser = BrowserOption.Chrome Then
@@ -78,12 +78,11 @@ Public Class Summary
         End If
 
 
-        Dim serviceUrl As String = $"https://web.jalreza.de/id100/compid{gCompanyItem.ID.ToString()}/"
+        Dim serviceUrl As String = $"https://web.jalreza.de/id100/compid{gCompanyItem.ID}/"
         contentWriter.WriteLine($"URL={serviceUrl}")
-        contentWriter.WriteLine($"AppendCardId={True.ToString()}")
+        contentWriter.WriteLine("AppendCardId=True")
         contentWriter.WriteLine($"AllowOrigin={New Uri(serviceUrl).GetLeftPart(UriPartial.Authority)}")
         contentWriter.Close()
-        contentWriter.Dispose()
     End Sub
 
     ''' <summary>
@@ -145,8 +144,7 @@ Public Class Summary
     ''' </summary>
     Private Sub AddFirewallRule()
 
-        Dim fwPolicyType As Type = Type.GetTypeFromProgID("HNetCfg.FwPolicy2")
-        Dim fwPolicy As INetFwPolicy2 = Activator.CreateInstance(fwPolicyType)
+        Dim fwPolicy As INetFwPolicy2 = Activator.CreateInstance(Type.GetTypeFromProgID("HNetCfg.FwPolicy2"))
 
         ' This is a bitmask of the profiles active right now. The rule does not cover profiles
         ' that become active later.
@@ -156,7 +154,7 @@ Public Class Summary
         Dim inboundRule As INetFwRule2
         inboundRule = Activator.CreateInstance(Type.GetTypeFromProgID("HNetCfg.FWRule"))
         inboundRule.Enabled = True
-        inboundRule.LocalPorts = CStr(5724)
+        inboundRule.LocalPorts = "5724"
         inboundRule.Protocol = NET_FW_IP_PROTOCOL_.NET_FW_IP_PROTOCOL_TCP
         inboundRule.Profiles = currentProfiles
 
@@ -193,7 +191,7 @@ Public Class Summary
         Catch ex As Exception
             LabelError.Text &= ex.Message & vbNewLine
             WriteConsole("ERROR")
-            WriteConsole(ex.StackTrace.ToString())
+            WriteConsole(ex.StackTrace)
             Return
         End Try
 
@@ -202,7 +200,7 @@ Public Class Summary
         Catch ex As Exception
             LabelError.Text &= ex.Message & vbNewLine
             WriteConsole("ERROR")
-            WriteConsole(ex.StackTrace.ToString())
+            WriteConsole(ex.StackTrace)
             Return
         End Try
 
@@ -213,7 +211,7 @@ Public Class Summary
         Catch ex As Exception
             LabelError.Text &= ex.Message & vbNewLine
             WriteConsole("ERROR")
-            WriteConsole(ex.StackTrace.ToString())
+            WriteConsole(ex.StackTrace)
         End Try
 
     End Sub
