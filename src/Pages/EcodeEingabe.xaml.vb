@@ -8,28 +8,28 @@ Namespace Jalreza.eGK.Install
 ''' </summary>
 Partial Public Class EcodeEingabe
     Inherits Windows.Controls.Page
-    Dim c As CompanyItemWS
+    Dim _company As CompanyItemWS
     Private Sub CheckIdentität()
         LabelFehlermeldung.Content = String.Empty
         Try
-            ' If this call throws, c keeps the value from any earlier successful check.
-            c = JalrezaSoapClient.GetCompanyByECode(JalrezaToken, TextBoxEC.Text)
+            ' If this call throws, _company keeps the value from any earlier successful check.
+            _company = JalrezaSoapClient.GetCompanyByECode(JalrezaToken, TextBoxEC.Text)
         Catch ex As Exception
             MsgBox("Ich konnte den jalrezaConnector nicht erreichen." & Environment.NewLine & "Wenden Sie sich an unseren Support.")
             Return
         End Try
         ' A missing result and an ID that converts to False both count as a failed check.
-        If c IsNot Nothing AndAlso c.ID Then
+        If _company IsNot Nothing AndAlso _company.ID Then
             StackProductKey.Visibility = Windows.Visibility.Collapsed
             TextBlockContent.Visibility = Windows.Visibility.Collapsed
             StackConfirm.Visibility = Windows.Visibility.Visible
             TextBlockTitel.Text = "Authentifizierungs-Ergebnis"
             ' Stores the entered key on the company that is handed on at confirmation.
-            c.EC = TextBoxEC.Text
-            TextBoxFirmenName.Text = c.Name
-            TextBoxAdresse.Text = c.Address
-            TextBoxPlzOrt.Text = c.Zip & " " & c.City
-            TextBoxTelefon.Text = "Tel: " & c.Phone
+            _company.EC = TextBoxEC.Text
+            TextBoxFirmenName.Text = _company.Name
+            TextBoxAdresse.Text = _company.Address
+            TextBoxPlzOrt.Text = _company.Zip & " " & _company.City
+            TextBoxTelefon.Text = "Tel: " & _company.Phone
         Else
             LabelFehlermeldung.Content = "Der Product Key konnte nicht authentifiziert werden."
 
@@ -44,11 +44,11 @@ Partial Public Class EcodeEingabe
 
     Private Sub EcodeEingabe_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         ' Clears any company left from an earlier visit whenever the page loads.
-        c = Nothing
+        _company = Nothing
     End Sub
 
-    Private Sub Button_Click(sender As Object, e As RoutedEventArgs) Handles ButtonConfirm.Click
-        gCompanyItem = c
+    Private Sub ButtonConfirm_Click(sender As Object, e As RoutedEventArgs) Handles ButtonConfirm.Click
+        gCompanyItem = _company
         ' Without an enclosing frame nothing navigates, though gCompanyItem is already set.
         Dim frame As ModernFrame = NavigationHelper.FindFrame(Nothing, Me)
         If frame IsNot Nothing Then frame.Source = New Uri("/Pages/BrowserAuswahl.xaml", UriKind.Relative)
