@@ -32,7 +32,6 @@ Public Class NeuStartCountDown
 
     Private Sub ButtonNeuStart_Click(sender As Object, e As RoutedEventArgs) Handles ButtonNeuStart.Click
         Process.Start("shutdown.exe", "-r -t 0")
-        Exit Sub
     End Sub
 
 End Class
