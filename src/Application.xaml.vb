@@ -12,8 +12,8 @@ Public Class Application
     ''' <summary>
     ''' DebuggerHidden keeps the debugger from stepping into this getter.
     ''' </summary>
-    <System.Diagnostics.DebuggerHidden()>
     Friend ReadOnly Property Info() As Global.Microsoft.VisualBasic.ApplicationServices.AssemblyInfo
+        <System.Diagnostics.DebuggerHidden()>
         Get
             ' Builds a new AssemblyInfo on every read, from this installer's own assembly
             ' attributes.
